@@ -18,11 +18,8 @@ Namespace Global.Gslsn08.Win.Forms
         Inherits Form
 
         Public Sub New()
-            Dim ok As New Button With {.Text = "OK", .DialogResult = DialogResult.OK, .Dock = DockStyle.Bottom}
             Controls.Add(New Label With {.Text = Application.ProductName & " " & Application.ProductVersion, .Dock = DockStyle.Fill})
-            Controls.Add(ok)
-            AcceptButton = ok
-            Text = "Version"
+            Controls.Add(New Button With {.Text = "OK", .DialogResult = DialogResult.OK, .Dock = DockStyle.Bottom})
         End Sub
     End Class
 
