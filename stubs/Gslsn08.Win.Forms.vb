@@ -3,8 +3,8 @@ Namespace Global.Gslsn08.Win.Forms
 
     Public Class FrmMain
         Inherits Form
-        Friend WithEvents ヘルプHToolStripMenuItem As New ToolStripMenuItem("ヘルプ(&H)")
-        Friend WithEvents tsmVersion As New ToolStripMenuItem("バージョン情報(&V)")
+        Friend ヘルプHToolStripMenuItem As New ToolStripMenuItem("ヘルプ(&H)")
+        Friend tsmVersion As New ToolStripMenuItem("バージョン情報(&V)")
 
         Public Sub New()
             MainMenuStrip = New MenuStrip
